@@ -405,7 +405,7 @@ Partial Public Class Form1
 
         '----------------------------------------------------Aggiunta immagine e testo orizzontali
         'aggiunta logo regione
-        gfx.DrawImage(logo, New XRect(20, 20, 560, 35))
+        gfx.DrawImage(ToXImage(logo), New XRect(20, 20, 560, 35))
 
         ' Rows are laid out as two centred columns, labels from x 20 and values from x 297, each
         ' 298 points wide, with rows 50 points apart.
@@ -448,7 +448,7 @@ Partial Public Class Form1
         If cmdscelta.SelectedIndex = 3 Then
             ' The machine picture is added only when cmdscelta is on index 3, the dashed item
             ' added in Form1_Load.
-            gfx.DrawImage(logo2, New XRect(220, 450, 200, 200))
+            gfx.DrawImage(ToXImage(logo2), New XRect(220, 450, 200, 200))
         End If
 
         'aggiunta stringhe listino
@@ -477,6 +477,15 @@ Partial Public Class Form1
         ' The saved file is opened with whatever program the system associates with it.
         Process.Start(NomeFile)
     End Sub
+
+    ''' <summary>
+    ''' This PDFsharp build draws only an XImage, so the picture is handed over as a PNG stream.
+    ''' </summary>
+    Private Shared Function ToXImage(picture As Image) As XImage
+        Dim stream As New System.IO.MemoryStream()
+        picture.Save(stream, System.Drawing.Imaging.ImageFormat.Png)
+        Return XImage.FromStream(stream)
+    End Function
 
     Private Sub frmvendemmiatrici_Enter(sender As Object, e As EventArgs) Handles frmvendemmiatrici.Enter
 
