@@ -1,0 +1,11 @@
+#!/usr/bin/env bash
+# Builds both price-list programs and their tests, then runs every test under Mono, in an Xvfb
+# display where there is none. The results are also written to test-results.xml.
+set -euo pipefail
+cd "$(dirname "$0")"
+export LANG=it_IT.UTF-8 MONO_IOMAP=all
+dotnet build 001_ListinoDRANORIO/tests -nologo -v q
+runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe"
+tests=(001_ListinoDRANORIO/tests/bin/Debug/net48/ListinoDRANORIO.Tests.dll)
+if [ -n "${DISPLAY:-}" ]; then display=(); else display=(xvfb-run -a); fi
+"${display[@]}" mono "$runner" "${tests[@]}" -noappdomain -parallel none -xml test-results.xml
