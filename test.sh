@@ -4,7 +4,7 @@
 set -euo pipefail
 cd "$(dirname "$0")"
 export LANG=it_IT.UTF-8 MONO_IOMAP=all
-dotnet build 001_ListinoDRANORIO/tests -nologo -v q
+dotnet build 001_ListinoDRANORIO/tests -nologo -v q -clp:ErrorsOnly
 runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe"
 tests=(001_ListinoDRANORIO/tests/bin/Debug/net48/ListinoDRANORIO.Tests.dll)
 if [ -n "${DISPLAY:-}" ]; then display=(); else display=(xvfb-run -a); fi

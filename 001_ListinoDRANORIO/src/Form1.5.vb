@@ -339,9 +339,10 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
-        ' PrintToFile has to be reset here because Salva sets it to True on the same PrintForm1,
-        ' and it would otherwise stay on for a later print.
+        ' PrintToFile and PrintAction have to be reset here because Salva sets them on the same
+        ' PrintForm1, and they would otherwise stay on for a later print.
         PrintForm1.PrinterSettings.PrintToFile = False
+        PrintForm1.PrintAction = System.Drawing.Printing.PrintAction.PrintToPreview
         PrintForm1.Print(Me, Microsoft.VisualBasic.PowerPacks.Printing.PrintForm.PrintOption.CompatibleModeClientAreaOnly)
     End Sub
 
