@@ -47,6 +47,24 @@ Friend Module FormHarness
         Return answered
     End Function
 
+    ''' <summary>
+    ''' Sends a key to the box as the keyboard does: the key going down, then the character it types.
+    ''' </summary>
+    Friend Sub Press(box As TextBox, key As Keys, character As Char)
+        box.WindowTarget.OnMessage(Message.Create(box.Handle, &H100, New IntPtr(key), IntPtr.Zero))
+        box.WindowTarget.OnMessage(Message.Create(box.Handle, &H102, New IntPtr(AscW(character)), IntPtr.Zero))
+    End Sub
+
+    ''' <summary>
+    ''' Moves the focus into the value field and out of it again, which validates it.
+    ''' </summary>
+    Friend Function Leaving(form As Form1) As List(Of String)
+        Return Answering(Sub()
+                             form.txtuno.Focus()
+                             form.cmdscelta.Focus()
+                         End Sub)
+    End Function
+
     Friend Function Price(value As Double) As String
         Return String.Format("Prezzo di riferimento {0:C}", value)
     End Function
