@@ -31,6 +31,9 @@ Namespace Global.Microsoft.VisualBasic.PowerPacks.Printing
         End Sub
 
         Public Sub Print(printForm As Form, printFormOption As PrintOption)
+            ' A dialog closed just before (the save dialog) leaves the screen once pending events run.
+            Application.DoEvents()
+            printForm.Refresh()
             Dim area As Rectangle = printForm.RectangleToScreen(printForm.ClientRectangle)
             Using image As New Bitmap(area.Width, area.Height)
                 Using g As Graphics = Graphics.FromImage(image)
@@ -38,7 +41,11 @@ Namespace Global.Microsoft.VisualBasic.PowerPacks.Printing
                 End Using
                 Using document As New PrintDocument()
                     document.DocumentName = DocumentName
-                    AddHandler document.PrintPage, Sub(sender, e) e.Graphics.DrawImage(image, e.MarginBounds.Location)
+                    AddHandler document.PrintPage,
+                        Sub(sender, e)
+                            Dim scale As Single = Math.Min(1, Math.Min(e.MarginBounds.Width / image.Width, e.MarginBounds.Height / image.Height))
+                            e.Graphics.DrawImage(image, e.MarginBounds.X, e.MarginBounds.Y, image.Width * scale, image.Height * scale)
+                        End Sub
                     If PrintAction = PrintAction.PrintToPreview Then
                         Using preview As New PrintPreviewDialog()
                             preview.Document = document
