@@ -4,8 +4,11 @@
 set -euo pipefail
 cd "$(dirname "$0")"
 export LANG=it_IT.UTF-8 MONO_IOMAP=all
-dotnet build 001_ListinoDRANORIO/tests -nologo -v q -clp:ErrorsOnly
+for project in 001_ListinoDRANORIO/tests 002_ListinoNORLEBEX/tests; do
+  dotnet build "$project" -nologo -v q -clp:ErrorsOnly
+done
 runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe"
-tests=(001_ListinoDRANORIO/tests/bin/Debug/net48/ListinoDRANORIO.Tests.dll)
+tests=(001_ListinoDRANORIO/tests/bin/Debug/net48/ListinoDRANORIO.Tests.dll
+  002_ListinoNORLEBEX/tests/bin/Debug/net48/ListinoNORLEBEX.Tests.dll)
 if [ -n "${DISPLAY:-}" ]; then display=(); else display=(xvfb-run -a); fi
 "${display[@]}" mono "$runner" "${tests[@]}" -noappdomain -parallel none -xml test-results.xml

@@ -77,7 +77,7 @@ namespace Listino_NORLEBEX
 				// sides only read SelectedIndex. An unselected combo reports -1 and matches no
 				// branch in this block.
 				if (cmbPrimaselez.SelectedIndex == 0 & cmbsecondascelta.SelectedIndex == 0) {
-					frmpostoguida.Enabled = false;
+					frmpostoguida.Enabled = true;
 					// This check is undone by the reset at the end of the method, so the user
 					// still has to pick the cab option explicitly.
 					optcabina.Checked = true;
@@ -87,7 +87,7 @@ namespace Listino_NORLEBEX
 					optstandard.Checked = true;
 					txtuno.Enabled = true;
 					txtuno.BackColor = Color.Yellow;
-					Label1.Text = "";
+					Label1.Text = "CV";
 				} else if (cmbPrimaselez.SelectedIndex == 0 & cmbsecondascelta.SelectedIndex == 1) {
 					frmpostoguida.Enabled = true;
 					FrmTrasmissione.Enabled = true;
