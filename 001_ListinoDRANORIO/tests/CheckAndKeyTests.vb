@@ -1,10 +1,7 @@
 Public Class CheckAndKeyTests
 
     Private Shared Function TractorWithStandardTransmissionAndCab() As Form1
-        Dim form As Form1 = OpenForm()
-        form.cmdscelta.SelectedItem = "Macchine agricole semoventi"
-        form.cmbPrimaselez.SelectedItem = "Trattori"
-        form.cmbsecondascelta.SelectedItem = "Trattori convenzionali"
+        Dim form As Form1 = Choose("Macchine agricole semoventi", "Trattori", "Trattori convenzionali")
         form.optstandard.PerformClick()
         form.optcabina.PerformClick()
         Return form
@@ -30,10 +27,7 @@ Public Class CheckAndKeyTests
 
     <Fact>
     Public Sub LeavingAHarvesterValueOutOfRangeShowsTheMessageAndEmptiesIt()
-        Using form As Form1 = OpenForm()
-            form.cmdscelta.SelectedItem = "Macchine agricole semoventi"
-            form.cmbPrimaselez.SelectedItem = "Mititrebbiatrici"
-            form.cmbsecondascelta.SelectedItem = "Mietitrebbiatrici"
+        Using form As Form1 = Choose("Macchine agricole semoventi", "Mititrebbiatrici", "Mietitrebbiatrici")
             form.optfissa.PerformClick()
             form.txtuno.Text = "100"
             Assert.Equal({"Il valore imputato deve essere compreso tra 158CV e 653CV"}, Leaving(form))

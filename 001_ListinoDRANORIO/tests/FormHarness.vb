@@ -12,6 +12,14 @@ Friend Module FormHarness
         Return form
     End Function
 
+    Friend Function Choose(category As String, family As String, Optional model As String = Nothing) As Form1
+        Dim form As Form1 = OpenForm()
+        form.cmdscelta.SelectedItem = category
+        form.cmbPrimaselez.SelectedItem = family
+        If model IsNot Nothing Then form.cmbsecondascelta.SelectedItem = model
+        Return form
+    End Function
+
     ''' <summary>
     ''' Runs the action while a timer answers each modal window: a message box is read and closed,
     ''' a save dialog is given fileName and saved, any other window (the print preview) is closed.

@@ -3,10 +3,7 @@ Imports System.IO
 Public Class PrintAndSaveTests
 
     Private Shared Function FormWithPrice() As Form1
-        Dim form As Form1 = OpenForm()
-        form.cmdscelta.SelectedItem = "Macchine agricole semoventi"
-        form.cmbPrimaselez.SelectedItem = "Telescopici"
-        form.cmbsecondascelta.SelectedItem = "Telescopici"
+        Dim form As Form1 = Choose("Macchine agricole semoventi", "Telescopici", "Telescopici")
         form.txtuno.Text = "100"
         form.txtdue.Text = "5000"
         form.Plscalcola.PerformClick()

@@ -1,13 +1,5 @@
 Public Class SelectionTests
 
-    Private Shared Function Choose(category As String, family As String, Optional model As String = Nothing) As Form1
-        Dim form As Form1 = OpenForm()
-        form.cmdscelta.SelectedItem = category
-        form.cmbPrimaselez.SelectedItem = family
-        If model IsNot Nothing Then form.cmbsecondascelta.SelectedItem = model
-        Return form
-    End Function
-
     <Fact>
     Public Sub ACategoryFillsItsFamilies()
         Using form As Form1 = OpenForm()

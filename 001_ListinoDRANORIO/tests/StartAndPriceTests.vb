@@ -20,10 +20,7 @@ Public Class StartAndPriceTests
 
     <Fact>
     Public Sub CalculateGivesThePriceOfAPlough()
-        Using form As Form1 = OpenForm()
-            form.cmdscelta.SelectedItem = "Macchine operatrici"
-            form.cmbPrimaselez.SelectedItem = "Lavorazione del terreno"
-            form.cmbsecondascelta.SelectedItem = "Aratri Bassa Tecnologia"
+        Using form As Form1 = Choose("Macchine operatrici", "Lavorazione del terreno", "Aratri Bassa Tecnologia")
             form.txtuno.Text = "1000"
             form.Plscalcola.PerformClick()
             Assert.Equal(Price(7.13 * 1000 * 0.775), form.prnlistino.Text)
