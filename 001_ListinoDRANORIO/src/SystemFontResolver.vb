@@ -1,3 +1,4 @@
+Imports System.Diagnostics
 Imports PdfSharp.Fonts
 
 ''' <summary>

@@ -42,20 +42,34 @@ Public Class PrintAndSaveTests
     End Sub
 
     ''' <summary>
-    ''' Mono 6.8 opens a file with Process.Start only when it is executable: for the saved PDF it
-    ''' throws Win32Exception (access denied) before it would ask xdg-open, so that is let through.
+    ''' The desktop's part is a recording xdg-open put first on PATH: it writes down the file that it
+    ''' is asked to open.
     ''' </summary>
     <Fact>
     Public Sub SavePdfWritesThePriceSheet()
         SystemFontResolver.Register()
         Dim fileName As String = NewFileName()
+        Dim desktop As String = NewFileName()
+        Dim opened As String = Path.Combine(desktop, "opened")
+        Directory.CreateDirectory(desktop)
+        File.WriteAllText(Path.Combine(desktop, "xdg-open"), "#!/bin/sh" & vbLf & "printf '%s' ""$1"" > """ & opened & """" & vbLf)
+        Process.Start("chmod", "+x """ & Path.Combine(desktop, "xdg-open") & """").WaitForExit()
+        Dim searchPath As String = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", desktop & ":" & searchPath)
         Dim price As String
-        Using form As Form1 = FormWithPrice()
-            price = form.prnlistino.Text
-            Dim opening As Exception = Nothing
-            Assert.Equal({"Salva in PdF"}, Answering(Sub() opening = Record.Exception(Sub() form.Button1.PerformClick()), fileName))
-            Assert.True(opening Is Nothing OrElse TypeOf opening Is ComponentModel.Win32Exception, opening?.ToString())
-        End Using
+        Try
+            Using form As Form1 = FormWithPrice()
+                price = form.prnlistino.Text
+                Assert.Equal({"Salva in PdF"}, Answering(Sub() form.Button1.PerformClick(), fileName))
+            End Using
+        Finally
+            Environment.SetEnvironmentVariable("PATH", searchPath)
+        End Try
+        Dim waited As Stopwatch = Stopwatch.StartNew()
+        While Not File.Exists(opened) AndAlso waited.ElapsedMilliseconds < 10000
+            Threading.Thread.Sleep(50)
+        End While
+        Assert.Equal(fileName & ".pdf", File.ReadAllText(opened))
         Dim text As String = PdfText(fileName & ".pdf")
         Assert.Contains("Telescopici", text)
         Assert.Contains(price, text)
