@@ -51,9 +51,10 @@ Public Class PrintAndSaveTests
         Dim fileName As String = NewFileName()
         Dim desktop As String = NewFileName()
         Dim opened As String = Path.Combine(desktop, "opened")
+        Dim xdgOpen As String = Path.Combine(desktop, "xdg-open")
         Directory.CreateDirectory(desktop)
-        File.WriteAllText(Path.Combine(desktop, "xdg-open"), "#!/bin/sh" & vbLf & "printf '%s' ""$1"" > """ & opened & """" & vbLf)
-        Process.Start("chmod", "+x """ & Path.Combine(desktop, "xdg-open") & """").WaitForExit()
+        File.WriteAllText(xdgOpen, "#!/bin/sh" & vbLf & "printf '%s' ""$1"" > """ & opened & """" & vbLf)
+        Process.Start("chmod", "+x """ & xdgOpen & """").WaitForExit()
         Dim searchPath As String = Environment.GetEnvironmentVariable("PATH")
         Environment.SetEnvironmentVariable("PATH", desktop & ":" & searchPath)
         Dim price As String
