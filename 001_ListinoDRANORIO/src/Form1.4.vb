@@ -6,23 +6,24 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Handles the calculate click. It turns empty boxes into zero, picks one linear price formula
-    ''' from the three selections, checks txtuno (and txtdue for some choices) against that
-    ''' formula's range, then applies the fixed reduction and writes the currency text.
+    ''' Handles the calculate click. It turns empty or non-numeric boxes into zero, picks one linear
+    ''' price formula from the three selections, checks txtuno (and txtdue for some choices) against
+    ''' that formula's range, then applies the fixed reduction and writes the currency text.
     ''' </summary>
     Private Sub plscalcola_Click(sender As Object, e As EventArgs) Handles Plscalcola.Click
         ' d is not declared in this handler, and only a matched branch assigns it. Resetting it
         ' here stops a price from an earlier click from surviving a click that matches nothing.
         d = 0
 
-        ' CDbl raises an exception on an empty string, so an empty box is set to "0" before any
-        ' range test. The zero is written back into the box the user sees.
-        If txtuno.Text = "" Then
+        ' CDbl raises an exception on a text that is no number, such as an empty box or a lone comma,
+        ' so such a box is set to "0" before any range test. The zero is written back into the box
+        ' the user sees.
+        If Not IsNumeric(txtuno.Text) Then
             txtuno.Text = "0"
         End If
         ' txtdue is set to "0" as well, even for choices that never read it, so it may show "0"
         ' after any click.
-        If txtdue.Text = "" Then
+        If Not IsNumeric(txtdue.Text) Then
             txtdue.Text = "0"
         End If
 

@@ -16,6 +16,9 @@ Partial Public Class Form1
     ''' pass, while 40 and 171 fail.
     ''' </summary>
     Private Sub txtuno_Validated(sender As Object, e As EventArgs) Handles txtuno.Validated
+        ' Text that is no number yet, such as an empty box or a lone comma, is not compared: the
+        ' calculate click turns it into zero.
+        If Not IsNumeric(txtuno.Text) Then Exit Sub
         'trattori
         If cmbPrimaselez.SelectedIndex = 0 And cmbsecondascelta.SelectedIndex = 0 Then   'cingolata bugiardino
             If optstandard.Checked = True And optcabina.Checked = True And txtuno.Text < 41 Then
@@ -147,7 +150,7 @@ Partial Public Class Form1
         ElseIf cmdscelta.SelectedIndex = 0 And cmbPrimaselez.SelectedIndex = 1 And cmbsecondascelta.SelectedIndex = 0 Then
             ' This branch also requires the first item of cmdscelta, unlike the branches above it.
             ' Weight in txtdue is tested only after the power in txtuno passes, because the rules
-            ' form one ElseIf chain.
+            ' form one ElseIf chain, and only once txtdue holds a number.
             If txtuno.Text < 48 Then
                 MessageBox.Show("Il valore imputato deveesere compreso tra 48CV e 177CV")
                 txtuno.Text = ""
@@ -156,11 +159,11 @@ Partial Public Class Form1
                 MessageBox.Show("Il valore imputato deveesere compreso tra 48CV e 177CV")
                 txtuno.Text = ""
                 prnlistino.Text = ""
-            ElseIf txtdue.Text < 3400 Then
+            ElseIf IsNumeric(txtdue.Text) AndAlso txtdue.Text < 3400 Then
                 MessageBox.Show("Il valore imputato deveesere compreso tra 3400 e 15650 kg")
                 txtdue.Text = ""
                 prnlistino.Text = ""
-            ElseIf txtdue.Text > 15650 Then
+            ElseIf IsNumeric(txtdue.Text) AndAlso txtdue.Text > 15650 Then
                 MessageBox.Show("Il valore imputato deveesere compreso tra 3400 e 15650 kg")
                 txtdue.Text = ""
                 prnlistino.Text = ""

@@ -26,6 +26,26 @@ Public Class CheckAndKeyTests
     End Sub
 
     <Fact>
+    Public Sub LeavingAnEmptyOrUnfinishedValueShowsNothingAndKeepsIt()
+        For Each value As String In {"", ","}
+            Using form As Form1 = TractorWithStandardTransmissionAndCab()
+                form.txtuno.Text = value
+                Assert.Empty(Leaving(form))
+                Assert.Equal(value, form.txtuno.Text)
+            End Using
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub LeavingATelescopicPowerBeforeItsWeightShowsNothing()
+        Using form As Form1 = Choose("Macchine agricole semoventi", "Telescopici", "Telescopici")
+            form.txtuno.Text = "100"
+            Assert.Empty(Leaving(form))
+            Assert.Equal("100", form.txtuno.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub LeavingAHarvesterValueOutOfRangeShowsTheMessageAndEmptiesIt()
         Using form As Form1 = Choose("Macchine agricole semoventi", "Mititrebbiatrici", "Mietitrebbiatrici")
             form.optfissa.PerformClick()

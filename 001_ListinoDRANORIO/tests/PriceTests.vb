@@ -62,13 +62,15 @@ Public Class PriceTests
     End Sub
 
     <Fact>
-    Public Sub EmptyFieldsBecomeZero()
-        Using form As Form1 = ChooseAndFill("Macchine raccolta olive", "Bacchiatrici pneumatiche", Nothing, "")
-            form.Plscalcola.PerformClick()
-            Assert.Equal("0", form.txtuno.Text)
-            Assert.Equal("0", form.txtdue.Text)
-            Assert.Equal(Price(205.36 * 0.775), form.prnlistino.Text)
-        End Using
+    Public Sub EmptyOrNonNumericFieldsBecomeZero()
+        For Each value As String In {"", ","}
+            Using form As Form1 = ChooseAndFill("Macchine raccolta olive", "Bacchiatrici pneumatiche", Nothing, value, value)
+                form.Plscalcola.PerformClick()
+                Assert.Equal("0", form.txtuno.Text)
+                Assert.Equal("0", form.txtdue.Text)
+                Assert.Equal(Price(205.36 * 0.775), form.prnlistino.Text)
+            End Using
+        Next
     End Sub
 
 End Class
