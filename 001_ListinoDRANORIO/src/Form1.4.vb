@@ -52,11 +52,11 @@ Partial Public Class Form1
                        And CDbl(txtuno.Text) >= 72 And CDbl(txtuno.Text) <= 189 Then
 
                     ' The powershift rows ignore the cabin options. Up to 189 one slope applies,
-                    ' giving 131348.39 at 189; from 190 the next formula gives 136503.3.
+                    ' giving 131348.39 at 189; above 189 the next formula gives 136503.3 at 190.
                     d = 732.51 * CDbl(txtuno.Text) - 7096
 
                 ElseIf optpowershift.Checked = True _
-                    And CDbl(txtuno.Text) >= 190 And CDbl(txtuno.Text) <= 500 Then
+                    And CDbl(txtuno.Text) > 189 And CDbl(txtuno.Text) <= 500 Then
 
                     d = 840.17 * CDbl(txtuno.Text) - 23129
 
@@ -610,13 +610,13 @@ Partial Public Class Form1
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 4 And cmbsecondascelta.SelectedIndex = 1 Then
 
-                ' Below 1033 the price is flat. From 1033 it is linear, starting at 13.788 × 1033
-                ' - 2154 = 12089.004, just above the flat 12084.
+                ' Up to 1032 the price is flat. Above 1032 it is linear, giving 13.788 × 1033
+                ' - 2154 = 12089.004 at 1033, just above the flat 12084.
                 If CDbl(txtuno.Text) >= 400 And CDbl(txtuno.Text) <= 1032 Then
 
                     d = 12084
 
-                ElseIf CDbl(txtuno.Text) >= 1033 And CDbl(txtuno.Text) <= 7000 Then
+                ElseIf CDbl(txtuno.Text) > 1032 And CDbl(txtuno.Text) <= 7000 Then
 
                     d = 13.788 * CDbl(txtuno.Text) - 2154
 
@@ -636,12 +636,12 @@ Partial Public Class Form1
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 4 And cmbsecondascelta.SelectedIndex = 3 Then
 
-                ' At 599 this gives 12889.176. From 600 the price becomes the flat 12900.
+                ' At 599 this gives 12889.176. Above 599 the price becomes the flat 12900.
                 If CDbl(txtuno.Text) >= 150 And CDbl(txtuno.Text) <= 599 Then
 
                     d = 21.224 * CDbl(txtuno.Text) + 176
 
-                ElseIf CDbl(txtuno.Text) >= 600 And CDbl(txtuno.Text) <= 1000 Then
+                ElseIf CDbl(txtuno.Text) > 599 And CDbl(txtuno.Text) <= 1000 Then
 
                     d = 12900
 
@@ -651,24 +651,24 @@ Partial Public Class Form1
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 4 And cmbsecondascelta.SelectedIndex = 4 Then
 
-                ' At 599 this gives 17236.496, and 600 to 1500 is the flat 17300. The rising part
-                ' from 1501 starts at 17302.6 and ends at 20827 for 1600, just under the flat
-                ' 20850 that follows.
+                ' At 599 this gives 17236.496, and above 599 up to 1500 is the flat 17300. The
+                ' rising part above 1500 gives 17302.6 at 1501 and ends at 20827 for 1600, just
+                ' under the flat 20850 that follows.
                 If CDbl(txtuno.Text) >= 150 And CDbl(txtuno.Text) <= 599 Then
 
                     d = 30.904 * CDbl(txtuno.Text) - 1275
 
 
-                ElseIf CDbl(txtuno.Text) >= 600 And CDbl(txtuno.Text) <= 1500 Then
+                ElseIf CDbl(txtuno.Text) > 599 And CDbl(txtuno.Text) <= 1500 Then
 
                     d = 17300
 
 
-                ElseIf CDbl(txtuno.Text) >= 1501 And CDbl(txtuno.Text) <= 1600 Then
+                ElseIf CDbl(txtuno.Text) > 1500 And CDbl(txtuno.Text) <= 1600 Then
 
                     d = 35.6 * CDbl(txtuno.Text) - 36133
 
-                ElseIf CDbl(txtuno.Text) >= 1601 And CDbl(txtuno.Text) <= 2200 Then
+                ElseIf CDbl(txtuno.Text) > 1600 And CDbl(txtuno.Text) <= 2200 Then
 
                     d = 20850
 
@@ -689,18 +689,18 @@ Partial Public Class Form1
 
             ElseIf cmbPrimaselez.SelectedIndex = 4 And cmbsecondascelta.SelectedIndex = 6 Then
 
-                ' At 1350 this gives 21403.75. The steep part from 1351 runs from 21550.36 to
-                ' 36139 at 1450, next to the flat 36150 above it.
+                ' At 1350 this gives 21403.75. The steep part above 1350 runs from 21550.36 at 1351
+                ' to 36139 at 1450, next to the flat 36150 above it.
                 If CDbl(txtuno.Text) >= 190 And CDbl(txtuno.Text) <= 1350 Then
 
                     d = 15.765 * CDbl(txtuno.Text) + 121
 
-                ElseIf CDbl(txtuno.Text) >= 1351 And CDbl(txtuno.Text) <= 1450 Then
+                ElseIf CDbl(txtuno.Text) > 1350 And CDbl(txtuno.Text) <= 1450 Then
 
                     d = 147.36 * CDbl(txtuno.Text) - 177533
 
 
-                ElseIf CDbl(txtuno.Text) >= 1451 And CDbl(txtuno.Text) <= 9000 Then
+                ElseIf CDbl(txtuno.Text) > 1450 And CDbl(txtuno.Text) <= 9000 Then
 
                     d = 36150
 
@@ -721,12 +721,12 @@ Partial Public Class Form1
 
             ElseIf cmbPrimaselez.SelectedIndex = 4 And cmbsecondascelta.SelectedIndex = 8 Then
 
-                ' At 2300 this gives 27398.82. The second formula starts at 30043.47 for 2301.
+                ' At 2300 this gives 27398.82. The second formula, above 2300, gives 30043.47 at 2301.
                 If CDbl(txtuno.Text) >= 680 And CDbl(txtuno.Text) <= 2300 Then
 
                     d = 10.775 * CDbl(txtuno.Text) + 2616.32
 
-                ElseIf CDbl(txtuno.Text) >= 2301 And CDbl(txtuno.Text) <= 4000 Then
+                ElseIf CDbl(txtuno.Text) > 2300 And CDbl(txtuno.Text) <= 4000 Then
 
                     d = 21.47 * CDbl(txtuno.Text) - 19359
 

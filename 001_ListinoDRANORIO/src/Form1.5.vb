@@ -70,6 +70,7 @@ Partial Public Class Form1
             ElseIf optcvt.Checked = True And txtuno.Text < 49 Then
                 MessageBox.Show("Il valore imputato deve essere compreso tra 49CV e 112CV")
                 txtuno.Text = ""
+                prnlistino.Text = ""
             ElseIf optcvt.Checked = True And txtuno.Text > 112 Then
                 MessageBox.Show("Il valore imputato deve essere compreso tra 49CV e 112CV")
                 txtuno.Text = ""
