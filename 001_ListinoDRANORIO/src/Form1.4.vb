@@ -15,9 +15,9 @@ Partial Public Class Form1
         ' here stops a price from an earlier click from surviving a click that matches nothing.
         d = 0
 
-        ' CDbl raises an exception on a text that is no number, such as an empty box or a lone comma,
-        ' so such a box is set to "0" before any range test. The zero is written back into the box
-        ' the user sees.
+        ' CDbl raises an exception on a text that is no number, such as an empty box or a lone
+        ' comma, so such a box is set to "0" before any range test. The zero is written back into
+        ' the box the user sees.
         If Not IsNumeric(txtuno.Text) Then
             txtuno.Text = "0"
         End If
