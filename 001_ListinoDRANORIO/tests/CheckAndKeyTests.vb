@@ -17,17 +17,8 @@ Public Class CheckAndKeyTests
     End Sub
 
     <Fact>
-    Public Sub LeavingAValueOnTheBoundKeepsIt()
-        Using form As Form1 = TractorWithStandardTransmissionAndCab()
-            form.txtuno.Text = "170"
-            Assert.Empty(Leaving(form))
-            Assert.Equal("170", form.txtuno.Text)
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub LeavingAnEmptyOrUnfinishedValueShowsNothingAndKeepsIt()
-        For Each value As String In {"", ","}
+    Public Sub LeavingAValueOnTheBoundOrNoNumberYetShowsNothingAndKeepsIt()
+        For Each value As String In {"170", "", ","}
             Using form As Form1 = TractorWithStandardTransmissionAndCab()
                 form.txtuno.Text = value
                 Assert.Empty(Leaving(form))
