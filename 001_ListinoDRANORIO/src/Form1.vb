@@ -3,8 +3,7 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     Dim nonNumberEntered As Boolean = False
-    Dim d As Double
-    Dim e As String
+    Dim prezzo As Double
 
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
@@ -38,7 +37,6 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Runs on every category change and puts all option controls back to their starting state.
-    ''' Inside this handler, e is the EventArgs parameter, not the form's String field.
     ''' </summary>
     Private Sub cmdscelta_SelectedIndexChanged(ByVal sender As System.Object, _
         ByVal e As System.EventArgs) Handles cmdscelta.SelectedIndexChanged
