@@ -247,18 +247,18 @@ Partial Public Class Form1
             Label2.Visible = False
             txtdue.Text = ""
             PictureBox1.Visible = False
-            If cmbPrimaselez.SelectedIndex = 0 Then 'SPECIALI FORESTALI motoseghe
+            If cmbPrimaselez.SelectedIndex = 0 Then 'rimorchi forestali motrici
                 cmbsecondascelta.Items.Add("1 asse")
                 cmbsecondascelta.Items.Add("2 assi")
                 cmbsecondascelta.Items.Add("2 assi motrici")
                 cmbsecondascelta.Items.Add("4 assi motrici")
 
-            ElseIf cmbPrimaselez.SelectedIndex = 1 Then 'cippatrici
+            ElseIf cmbPrimaselez.SelectedIndex = 1 Then 'rimorchi forestali non motrici
                 cmbsecondascelta.Items.Add("fisso")
                 cmbsecondascelta.Items.Add("ribaltabile tre lati")
                 cmbsecondascelta.Items.Add("culla per tronchi")
 
-            ElseIf cmbPrimaselez.SelectedIndex = 2 Then 'carrello forestale 1 ASSE
+            ElseIf cmbPrimaselez.SelectedIndex = 2 Then 'forwarder
                 '6 Trattore forestale
                 PictureBox1.Visible = True
                 ' When a size value is asked for, it replaces the sub-type choice. The list stays
@@ -278,7 +278,7 @@ Partial Public Class Form1
                 PictureBox1.Image = My.Resources.ForwarderBN
 
 
-            ElseIf cmbPrimaselez.SelectedIndex = 3 Then 'CARRELLO A CINGOLI
+            ElseIf cmbPrimaselez.SelectedIndex = 3 Then 'TESTE HARVESTER
                 cmbsecondascelta.Items.Add("a rulli")
                 cmbsecondascelta.Items.Add("a cingoli")
 
@@ -298,7 +298,7 @@ Partial Public Class Form1
                 txtuno.BackColor = Color.Yellow
                 PictureBox1.Image = My.Resources.pinzepertronchiBN
 
-            ElseIf cmbPrimaselez.SelectedIndex = 6 Then 'EXTRACTOR FAN
+            ElseIf cmbPrimaselez.SelectedIndex = 6 Then 'GRU A CAVO BIFUNE
                 cmbsecondascelta.Items.Add("con motore indipendente")
                 cmbsecondascelta.Items.Add("con motore PdP")
 
@@ -319,7 +319,7 @@ Partial Public Class Form1
                 txtuno.BackColor = Color.Yellow
                 PictureBox1.Image = My.Resources.vericelliBN
 
-            ElseIf cmbPrimaselez.SelectedIndex = 9 Then 'MINISVERGATORI E BRACCI DECESPUGLIATORI'
+            ElseIf cmbPrimaselez.SelectedIndex = 9 Then 'MINIVERICELLI'
                 PictureBox1.Visible = True
                 cmbsecondascelta.Enabled = False
                 Label1.Text = "Potenza kW"
@@ -358,7 +358,7 @@ Partial Public Class Form1
                 txtdue.BackColor = Color.Yellow
                 PictureBox1.Image = My.Resources.CarrelliforestaliBN
 
-            ElseIf cmbPrimaselez.SelectedIndex = 13 Then 'argani
+            ElseIf cmbPrimaselez.SelectedIndex = 13 Then 'cippatrici
                 ' Same two options as index 6, so the sub-type index alone does not tell these two
                 ' categories apart.
                 cmbsecondascelta.Items.Add("con motore indipendente")
@@ -367,8 +367,7 @@ Partial Public Class Form1
 
 
         ElseIf cmdscelta.SelectedIndex = 4 Then
-            ' Generatori di corrente
-            ' Pressa da fieno
+            ' Macchine raccolta olive
             cmbsecondascelta.Items.Clear()
             ' This group never offers sub-types. Every index asks for one value in txtuno, and
             ' only the unit in Label1 changes.
@@ -377,11 +376,11 @@ Partial Public Class Form1
             Label2.Visible = False
             txtdue.Visible = False
             txtdue.Text = ""
-            If cmbPrimaselez.SelectedIndex = 0 Then 'generatori di corrente
+            If cmbPrimaselez.SelectedIndex = 0 Then 'bacchiatrici elettriche al piombo
                 txtuno.Enabled = True
                 txtuno.BackColor = Color.Yellow
                 Label1.Text = "KWe"
-            ElseIf cmbPrimaselez.SelectedIndex = 1 Then 'raccolta foraggi
+            ElseIf cmbPrimaselez.SelectedIndex = 1 Then 'bacchiatrici elettriche al litio
                 txtuno.Enabled = True
                 txtuno.BackColor = Color.Yellow
                 Label1.Text = "kWe"
@@ -397,11 +396,11 @@ Partial Public Class Form1
                 txtuno.Enabled = True
                 txtuno.BackColor = Color.Yellow
                 Label1.Text = "CV"
-            ElseIf cmbPrimaselez.SelectedIndex = 5 Then 'zootechnia
+            ElseIf cmbPrimaselez.SelectedIndex = 5 Then 'raccoglitrici scavallanti semoventi
                 txtuno.Enabled = True
                 txtuno.BackColor = Color.Yellow
                 Label1.Text = "CV"
-            ElseIf cmbPrimaselez.SelectedIndex = 8 Then 'Trinciastocchi
+            ElseIf cmbPrimaselez.SelectedIndex = 8 Then 'scuotitrici semoventi
                 txtuno.Enabled = True
                 txtuno.BackColor = Color.Yellow
                 Label1.Text = "CV"

@@ -20,7 +20,7 @@ Partial Public Class Form1
         ' calculate click turns it into zero.
         If Not IsNumeric(txtuno.Text) Then Exit Sub
         'trattori
-        If cmbPrimaselez.SelectedIndex = 0 And cmbsecondascelta.SelectedIndex = 0 Then   'cingolata bugiardino
+        If cmbPrimaselez.SelectedIndex = 0 And cmbsecondascelta.SelectedIndex = 0 Then   'trattori convenzionali
             If optstandard.Checked = True And optcabina.Checked = True And txtuno.Text < 41 Then
                 MessageBox.Show("Il valore imputato deve essere compreso tra 41 e 170 CV")
                 txtuno.Text = ""
@@ -56,7 +56,7 @@ Partial Public Class Form1
                 prnlistino.Text = ""
 
             End If
-        ElseIf cmbPrimaselez.SelectedIndex = 0 And cmbsecondascelta.SelectedIndex = 1 Then 'cingolata mollette
+        ElseIf cmbPrimaselez.SelectedIndex = 0 And cmbsecondascelta.SelectedIndex = 1 Then 'trattori specializzati
             ' With a cab selected, the 72–112 CV rule is matched first, so the 49–112 CV
             ' transmission rule applies only when the cab option is off.
             If optcabina.Checked = True And txtuno.Text < 72 Then
@@ -85,7 +85,7 @@ Partial Public Class Form1
                 prnlistino.Text = ""
             End If
 
-        ElseIf cmbPrimaselez.SelectedIndex = 0 And cmbsecondascelta.SelectedIndex = 2 Then   'cingolata vignaioli
+        ElseIf cmbPrimaselez.SelectedIndex = 0 And cmbsecondascelta.SelectedIndex = 2 Then   'trattori isodiametrici
             ' With the reversible option, the 24–98 CV range applies whatever transmission or cab
             ' is chosen.
             If CBreversibile.Checked = True Then
@@ -125,7 +125,7 @@ Partial Public Class Form1
                     txtuno.Text = ""
                 End If
             End If
-        ElseIf cmbPrimaselez.SelectedIndex = 0 And cmbsecondascelta.SelectedIndex = 3 Then   'cingolata klemmens
+        ElseIf cmbPrimaselez.SelectedIndex = 0 And cmbsecondascelta.SelectedIndex = 3 Then   'trattori cingolati
 
             ' The rubber and steel options have separate, non-overlapping power ranges: 383–628 CV
             ' and 73–101 CV.
@@ -147,7 +147,7 @@ Partial Public Class Form1
                 prnlistino.Text = ""
             End If
 
-            'motori diesel
+            'telescopici
         ElseIf cmdscelta.SelectedIndex = 0 And cmbPrimaselez.SelectedIndex = 1 And cmbsecondascelta.SelectedIndex = 0 Then
             ' This branch also requires the first item of cmdscelta, unlike the branches above it.
             ' Weight in txtdue is tested only after the power in txtuno passes, because the rules
@@ -171,8 +171,8 @@ Partial Public Class Form1
             End If
 
 
-            'macchine operatrici
-        ElseIf cmbPrimaselez.SelectedIndex = 2 And cmbsecondascelta.SelectedIndex = 0 Then    'macchine operatrici miscelatori alimentatori misti
+            'mietitrebbiatrici e testate
+        ElseIf cmbPrimaselez.SelectedIndex = 2 And cmbsecondascelta.SelectedIndex = 0 Then    'mietitrebbiatrici
             If optfissa.Checked = True And txtuno.Text < 158 Then
                 MessageBox.Show("Il valore imputato deve essere compreso tra 158CV e 653CV")
                 txtuno.Text = ""
@@ -193,7 +193,7 @@ Partial Public Class Form1
 
             End If
 
-        ElseIf cmbPrimaselez.SelectedIndex = 2 And cmbsecondascelta.SelectedIndex = 1 Then    'macchine rinnovo carreggiate viticolo Battipalo frutteto
+        ElseIf cmbPrimaselez.SelectedIndex = 2 And cmbsecondascelta.SelectedIndex = 1 Then    'testate
             ' In this group the same box holds different units depending on the option: metres
             ' (3.7–10.7), rows (4–14) or kilograms (1200–2500).
             If optfrumento.Checked = True And txtuno.Text < 3.7 Then
@@ -223,8 +223,8 @@ Partial Public Class Form1
                 prnlistino.Text = ""
             End If
 
-            'macchine allevamento
-        ElseIf cmbPrimaselez.SelectedIndex = 3 And cmbsecondascelta.SelectedIndex = 0 Then    'macchine semoventi trainate
+            'vendemmiatrici
+        ElseIf cmbPrimaselez.SelectedIndex = 3 And cmbsecondascelta.SelectedIndex = 0 Then    'vendemmiatrici semoventi e trainate
             If optsemoventi.Checked = True And txtuno.Text < 60 Then
                 MessageBox.Show("Il valore imputato deve essere compreso tra 60Cv e 175CV")
                 txtuno.Text = ""
@@ -244,7 +244,7 @@ Partial Public Class Form1
                 prnlistino.Text = ""
 
             End If
-            'trattori
+            'falciatrincicaricatrici
         ElseIf cmdscelta.SelectedIndex = 0 And cmbPrimaselez.SelectedIndex = 4 And cmbsecondascelta.SelectedIndex = 0 Then
             If txtuno.Text < 408 Then
                 MessageBox.Show("Il valore imputato deve essere compreso tra 408CV e 1078CV")
@@ -286,8 +286,7 @@ Partial Public Class Form1
         frmtestata.Enabled = False
 
         ' The long-form date set here is the one printed at the foot of the PDF page.
-        Dim f As Date = Date.Today
-        Label6.Text = f.ToLongDateString()
+        Label6.Text = Date.Today.ToLongDateString()
         PictureBox1.Visible = False
 
 
@@ -400,17 +399,13 @@ Partial Public Class Form1
         ' The logo is reassigned from the resources before it is read, so the PDF always shows
         ' that image, whatever PictureBox2 held before.
         PictureBox2.Image = My.Resources.LogoPSR_2014_2020_completo_orizzontaleJPG1
-        Dim logo As Image = PictureBox2.Image
-        Dim logo2 As Image = PictureBox1.Image
         Dim font1 As XFont = New XFont("Verdana", 13, XFontStyle.BoldItalic)
         Dim font2 As XFont = New XFont("Arial", 13, XFontStyle.Regular)
         Dim font3 As XFont = New XFont("Arial", 13, XFontStyle.Bold)
-        Dim w As String = page.Width
-        Dim h As String = page.Height
 
         '----------------------------------------------------Aggiunta immagine e testo orizzontali
         'aggiunta logo regione
-        gfx.DrawImage(ToXImage(logo), New XRect(20, 20, 560, 35))
+        gfx.DrawImage(ToXImage(PictureBox2.Image), New XRect(20, 20, 560, 35))
 
         ' Rows are laid out as two centred columns, labels from x 20 and values from x 297, each
         ' 298 points wide, with rows 50 points apart.
@@ -431,7 +426,7 @@ Partial Public Class Form1
         gfx.DrawString(txtuno.Text, font1, XBrushes.Black, New XRect(297, 300, 298.0, 30), XStringFormat.Center) 'stringa valore CV
 
         ' The second label and value row at y 350 is drawn only when Label2 has text, for example
-        ' the weight field shown for diesel engines.
+        ' the weight field shown for telescopic handlers.
         If Label2.Text = "" Then
             gfx.DrawString("", font2, XBrushes.White, New XRect(20, 350, 298.0, 30), XStringFormat.Center)
 
@@ -453,7 +448,7 @@ Partial Public Class Form1
         If cmdscelta.SelectedIndex = 3 Then
             ' The machine picture is added only when cmdscelta is on index 3, the dashed item
             ' added in Form1_Load.
-            gfx.DrawImage(ToXImage(logo2), New XRect(220, 450, 200, 200))
+            gfx.DrawImage(ToXImage(PictureBox1.Image), New XRect(220, 450, 200, 200))
         End If
 
         'aggiunta stringhe listino
