@@ -31,8 +31,7 @@ namespace Listino_NORLEBEX
 			frmmietitrebbia.Enabled = false;
 			frmtestata.Enabled = false;
 
-			DateTime f = DateTime.Today;
-			Label6.Text = f.ToLongDateString();
+			Label6.Text = DateTime.Today.ToLongDateString();
 			PictureBox1.Visible = false;
 		}
 

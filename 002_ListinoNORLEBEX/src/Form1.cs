@@ -1,10 +1,5 @@
-using Microsoft.VisualBasic;
 using System;
 using System.Drawing;
-using System.Drawing.Drawing2D;
-using System.Drawing.Imaging;
-using System.IO;
-using System.Runtime.CompilerServices;
 using System.Windows.Forms;
 
 namespace Listino_NORLEBEX
@@ -172,24 +167,24 @@ namespace Listino_NORLEBEX
 				if (cmbPrimaselez.SelectedIndex == 1 & cmbsecondascelta.SelectedIndex == 0) {
 					txtuno.Enabled = true;
 					txtuno.BackColor = Color.Yellow;
-					Label1.Text = ("m");
+					Label1.Text = "m";
 				} else if (cmbPrimaselez.SelectedIndex == 1 & cmbsecondascelta.SelectedIndex == 3) {
 					txtuno.Enabled = true;
 					txtuno.BackColor = Color.Yellow;
-					Label1.Text = ("m");
+					Label1.Text = "m";
 				}
 				else if (cmbPrimaselez.SelectedIndex == 2 & cmbsecondascelta.SelectedIndex == 0) {
 					txtuno.Enabled = true;
 					txtuno.BackColor = Color.Yellow;
-					Label1.Text = ("dmcubi");
+					Label1.Text = "dmcubi";
 				} else if (cmbPrimaselez.SelectedIndex == 2 & cmbsecondascelta.SelectedIndex == 1) {
 					txtuno.Enabled = true;
 					txtuno.BackColor = Color.Yellow;
-					Label1.Text = ("mcubi");
+					Label1.Text = "mcubi";
 				} else if (cmbPrimaselez.SelectedIndex == 2 & cmbsecondascelta.SelectedIndex == 2) {
 					txtuno.Enabled = true;
 					txtuno.BackColor = Color.Yellow;
-					Label1.Text = ("mcubi");
+					Label1.Text = "mcubi";
 
 				} else if (cmbPrimaselez.SelectedIndex == 2 & cmbsecondascelta.SelectedIndex == 3) {
 					txtuno.Enabled = true;
@@ -224,7 +219,7 @@ namespace Listino_NORLEBEX
 					txtuno.BackColor = Color.Yellow;
 
 				} else if (cmbPrimaselez.SelectedIndex == 3 & cmbsecondascelta.SelectedIndex == 1) {
-					Label1.Text =("Litri");
+					Label1.Text = "Litri";
 					txtuno.Enabled = true;
 
 					txtuno.BackColor = Color.Yellow;
@@ -269,40 +264,40 @@ namespace Listino_NORLEBEX
 				} else if (cmbPrimaselez.SelectedIndex == 4 & cmbsecondascelta.SelectedIndex == 7) {
 					txtuno.Enabled = true;
 					txtuno.BackColor = Color.Yellow;
-					Label1.Text = ("m");
+					Label1.Text = "m";
 				}else if (cmbPrimaselez.SelectedIndex == 5 & cmbsecondascelta.SelectedIndex == 0) {
 					txtuno.Enabled = true;
 					txtuno.BackColor = Color.Yellow;
-					Label1.Text = ("CV");
+					Label1.Text = "CV";
 				}
 				else if (cmbPrimaselez.SelectedIndex == 5 & cmbsecondascelta.SelectedIndex == 1) {
 					txtuno.Enabled = true;
 					txtuno.BackColor = Color.Yellow;
-					Label1.Text = ("mcubi");
+					Label1.Text = "mcubi";
 				} else if (cmbPrimaselez.SelectedIndex == 5 & cmbsecondascelta.SelectedIndex == 2) {
 					txtuno.Enabled = true;
 					txtuno.BackColor = Color.Yellow;
-					Label1.Text = ("mcubi");
+					Label1.Text = "mcubi";
 				} else if (cmbPrimaselez.SelectedIndex == 5 & cmbsecondascelta.SelectedIndex == 3) {
 					txtuno.Enabled = true;
 					txtuno.BackColor = Color.Yellow;
-					Label1.Text = ("mcubi");
+					Label1.Text = "mcubi";
 				} else if (cmbPrimaselez.SelectedIndex == 5 & cmbsecondascelta.SelectedIndex == 4) {
 					txtuno.Enabled = true;
 					txtuno.BackColor = Color.Yellow;
-					Label1.Text = ("mcubi");
+					Label1.Text = "mcubi";
 				} else if (cmbPrimaselez.SelectedIndex == 5 & cmbsecondascelta.SelectedIndex == 5) {
 					txtuno.Enabled = true;
 					txtuno.BackColor = Color.Yellow;
-					Label1.Text = ("mcubi");
+					Label1.Text = "mcubi";
 				} else if (cmbPrimaselez.SelectedIndex == 5 & cmbsecondascelta.SelectedIndex == 6) {
 					txtuno.Enabled = true;
 					txtuno.BackColor = Color.Yellow;
-					Label1.Text = ("mcubi");
+					Label1.Text = "mcubi";
 				} else if (cmbPrimaselez.SelectedIndex ==5 & cmbsecondascelta.SelectedIndex == 7) {
 					txtuno.Enabled = true;
 					txtuno.BackColor = Color.Yellow;
-					Label1.Text = ("mcubi");
+					Label1.Text = "mcubi";
 				} else if (cmbPrimaselez.SelectedIndex == 8 & cmbsecondascelta.SelectedIndex == 1) {
 					txtdue.Visible = true;
 					txtdue.Enabled = true;
@@ -311,13 +306,13 @@ namespace Listino_NORLEBEX
 
 					txtuno.Enabled = true;
 					txtuno.BackColor = Color.Yellow;
-					Label1.Text = ("m");
-					Label2.Text = ("Kg");
+					Label1.Text = "m";
+					Label2.Text = "Kg";
 				} else {
 
 					txtuno.Enabled = true;
 					txtuno.BackColor = Color.Yellow;
-					Label1.Text = ("Kg");
+					Label1.Text = "Kg";
 				}
 
 			} else if (cmdscelta.SelectedIndex == 2) {
@@ -335,7 +330,7 @@ namespace Listino_NORLEBEX
 					txtuno.Enabled = true;
 					txtuno.BackColor = Color.Yellow;
 
-					Label1.Text = ("kg");
+					Label1.Text = "kg";
 				}
 
 			} else if (cmdscelta.SelectedIndex == 3) {
@@ -348,57 +343,57 @@ namespace Listino_NORLEBEX
 				// the matching machine picture from the project resources.
 				if (cmbPrimaselez.SelectedIndex == 0 & cmbsecondascelta.SelectedIndex == 0) {
 					//1 asse semimotore
-					Label1.Text = ("Massa a vuoto kg");
+					Label1.Text = "Massa a vuoto kg";
 					txtuno.Enabled = true;
 					txtuno.BackColor = Color.Yellow;
 
 					Label2.Visible = true;
 					txtdue.Visible = true;
 					txtdue.Enabled = true;
-					Label2.Text = ("Massa complessiva a pieno carico kg");
+					Label2.Text = "Massa complessiva a pieno carico kg";
 					txtdue.BackColor = Color.Yellow;
 					PictureBox1.Image = Listino_NORLEBEX.My.Resources.Resources.Rimorchiforestali1assemotriceBN;
 				} else if (cmbPrimaselez.SelectedIndex == 0 & cmbsecondascelta.SelectedIndex == 1) {
 					//2 assi con motore
-					Label1.Text = ("Massa a vuoto kg");
+					Label1.Text = "Massa a vuoto kg";
 					txtuno.Enabled = true;
 					txtuno.BackColor = Color.Yellow;
 					PictureBox1.Image = Listino_NORLEBEX.My.Resources.Resources.Rimorchiforestali2assi1motoreBN;
 
 				} else if (cmbPrimaselez.SelectedIndex == 0 & cmbsecondascelta.SelectedIndex == 2) {
 					//2 assi motori
-					Label1.Text = ("Massa a vuoto kg");
+					Label1.Text = "Massa a vuoto kg";
 					txtuno.Enabled = true;
 					txtuno.BackColor = Color.Yellow;
 					PictureBox1.Image = Listino_NORLEBEX.My.Resources.Resources.Rimorchiforestali2assimotriciBN;
 
 				} else if (cmbPrimaselez.SelectedIndex == 0 & cmbsecondascelta.SelectedIndex == 3) {
 					//4 assi motori
-					Label1.Text = ("Massa a vuoto kg");
+					Label1.Text = "Massa a vuoto kg";
 					txtuno.Enabled = true;
 					txtuno.BackColor = Color.Yellow;
 					Label2.Visible = true;
 					txtdue.Visible = true;
 					txtdue.Enabled = true;
-					Label2.Text = ("Massa complessiva a pieno carico kg");
+					Label2.Text = "Massa complessiva a pieno carico kg";
 					txtdue.BackColor = Color.Yellow;
 					PictureBox1.Image = Listino_NORLEBEX.My.Resources.Resources.Rimorchiforestali4AssimotriciBN;
 				} else if (cmbPrimaselez.SelectedIndex == 1 & cmbsecondascelta.SelectedIndex == 0) {
 					//1 asse non motore
-					Label1.Text =("Massa a vuoto kg");
+					Label1.Text = "Massa a vuoto kg";
 					txtuno.Enabled = true;
 					txtuno.BackColor = Color.Yellow;
 					PictureBox1.Image = Listino_NORLEBEX.My.Resources.Resources.rimorchiforestaliassinonmotrici1aaseBN;
 				} else if (cmbPrimaselez.SelectedIndex == 1 & cmbsecondascelta.SelectedIndex == 1) {
 					//2 assi non motori
-					Label1.Text = ("Massa a vuoto kg");
+					Label1.Text = "Massa a vuoto kg";
 					txtuno.Enabled = true;
 					txtuno.BackColor = Color.Yellow;
 					PictureBox1.Image = Listino_NORLEBEX.My.Resources.Resources.rimorchiforestalinonmotrici2assiBN;
 
 				} else if (cmbPrimaselez.SelectedIndex == 1 & cmbsecondascelta.SelectedIndex == 2) {
 				//4 assi non motori
-					Label1.Text = ("Massa a vuoto kg");
+					Label1.Text = "Massa a vuoto kg";
 					txtuno.Enabled = true;
 					txtuno.BackColor=Color.Yellow;
 					PictureBox1.Image = Listino_NORLEBEX.My.Resources.Resources.Rimorchiforestalinonmotrici4assiBN;
@@ -406,49 +401,49 @@ namespace Listino_NORLEBEX
 				} else if (cmbPrimaselez.SelectedIndex == 2 & cmbsecondascelta.SelectedIndex == 0) {
 				} else if (cmbPrimaselez.SelectedIndex == 3 & cmbsecondascelta.SelectedIndex == 0) {
 					//Testata
-					Label1.Text = ("Diametro massimo abbattimento mm");
+					Label1.Text = "Diametro massimo abbattimento mm";
 					txtuno.Enabled = true;
 					txtuno.BackColor = Color.Yellow;
 					PictureBox1.Image = Listino_NORLEBEX.My.Resources.Resources.TesteHarvesterBN;
 				} else if (cmbPrimaselez.SelectedIndex == 3 & cmbsecondascelta.SelectedIndex == 1) {
 					//Testata
-					Label1.Text =("Massa a vuoto kg");
+					Label1.Text = "Massa a vuoto kg";
 					txtuno.Enabled = true;
 					txtuno.BackColor = Color.Yellow;
 					Label2.Visible = true;
 					txtdue.Visible = true;
 					txtdue.Enabled = true;
-					Label2.Text = ("Diametro massimo abbattimento mm");
+					Label2.Text = "Diametro massimo abbattimento mm";
 					txtdue.BackColor = Color.Yellow;
 					PictureBox1.Image = Listino_NORLEBEX.My.Resources.Resources.testeharvestercingoliBN;
 
 				}else if (cmbPrimaselez.SelectedIndex == 4 & cmbsecondascelta.SelectedIndex == 0) {
 					//diretto
-					Label1.Text = ("Lunghezza braccio m");
+					Label1.Text = "Lunghezza braccio m";
 					txtuno.Enabled = true;
 					txtuno.BackColor = Color.Yellow;
 					Label2.Visible = true;
 					txtdue.Visible = true;
 					txtdue.Enabled = true;
-					Label2.Text = ("Momento di sollevamento kNm");
+					Label2.Text = "Momento di sollevamento kNm";
 					txtdue.BackColor = Color.Yellow;
 					PictureBox1.Image = Listino_NORLEBEX.My.Resources.Resources.gruforestalibracciodrittoBN;
 
 				} else if (cmbPrimaselez.SelectedIndex == 4 & cmbsecondascelta.SelectedIndex == 1) {
 					//telescopico
-					Label1.Text = ("Momento di sollevamento kNm");
+					Label1.Text = "Momento di sollevamento kNm";
 					txtuno.Enabled = true;
 					txtuno.BackColor = Color.Yellow;
 					PictureBox1.Image = Listino_NORLEBEX.My.Resources.Resources.gruforestalibracciotelescopicoBN2;
 				} else if (cmbPrimaselez.SelectedIndex == 4 & cmbsecondascelta.SelectedIndex == 2) {
 					//ripiegabile a Z
-					Label1.Text = ("Lunghezza braccio m");
+					Label1.Text = "Lunghezza braccio m";
 					txtuno.Enabled = true;
 					txtuno.BackColor = Color.Yellow;
 					Label2.Visible = true;
 					txtdue.Visible = true;
 					txtdue.Enabled = true;
-					Label2.Text = ("Momento di sollevamento kNm");
+					Label2.Text = "Momento di sollevamento kNm";
 					txtdue.BackColor = Color.Yellow;
 					PictureBox1.Image = Listino_NORLEBEX.My.Resources.Resources.gruforestaliripiegamentozBN;
 				}
@@ -456,13 +451,13 @@ namespace Listino_NORLEBEX
 				}
 				else if (cmbPrimaselez.SelectedIndex == 6 & cmbsecondascelta.SelectedIndex == 0) {
 					//bifune con motore indipendente
-					Label1.Text = ("Potenza kW");
+					Label1.Text = "Potenza kW";
 					txtuno.Enabled = true;
 					txtuno.BackColor = Color.Yellow;
 					PictureBox1.Image = Listino_NORLEBEX.My.Resources.Resources.bifunemotereindipendenteBN;
 				} else if (cmbPrimaselez.SelectedIndex == 6 & cmbsecondascelta.SelectedIndex == 1) {
 					//bifune con PdP
-					Label1.Text = ("Massa impianto senza fune kg");
+					Label1.Text = "Massa impianto senza fune kg";
 					txtuno.Enabled = true;
 					txtuno.BackColor = Color.Yellow;
 					PictureBox1.Image = Listino_NORLEBEX.My.Resources.Resources.bifunePdPBN;
@@ -474,24 +469,24 @@ namespace Listino_NORLEBEX
 				}else if (cmbPrimaselez.SelectedIndex == 12 & cmbsecondascelta.SelectedIndex == 0) {
 				} else if (cmbPrimaselez.SelectedIndex == 13 & cmbsecondascelta.SelectedIndex == 0) {
 					//cippatrice con motore indipendente
-					Label1.Text =("Massa a vuoto kg");
+					Label1.Text = "Massa a vuoto kg";
 					txtuno.Enabled = true;
 					txtuno.BackColor = Color.Yellow;
 					Label2.Visible = true;
 					txtdue.Visible = true;
 					txtdue.Enabled = true;
-					Label2.Text = ("Diametro massimo triturabile mm");
+					Label2.Text = "Diametro massimo triturabile mm";
 					txtdue.BackColor = Color.Yellow;
 					PictureBox1.Image = Listino_NORLEBEX.My.Resources.Resources.ciipatricimotoreindipendenteBN;
 				} else if (cmbPrimaselez.SelectedIndex == 13 & cmbsecondascelta.SelectedIndex == 1) {
 					//cippatrice con PdP
-					Label1.Text = ("Massa a vuoto kg");
+					Label1.Text = "Massa a vuoto kg";
 					txtuno.Enabled = true;
 					txtuno.BackColor = Color.Yellow;
 					Label2.Visible = true;
 					txtdue.Visible = true;
 					txtdue.Enabled = true;
-					Label2.Text = ("Diametro massimo triturabile mm");
+					Label2.Text = "Diametro massimo triturabile mm";
 					txtdue.BackColor = Color.Yellow;
 					PictureBox1.Image = Listino_NORLEBEX.My.Resources.Resources.cippatriciPdPBN;
 				} else {
@@ -500,7 +495,7 @@ namespace Listino_NORLEBEX
 					// combo: a single Kg field, with no new picture.
 					txtuno.Enabled = true;
 					txtuno.BackColor = Color.Yellow;
-					Label1.Text = ("Kg");
+					Label1.Text = "Kg";
 				}
 			}
 
